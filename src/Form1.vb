@@ -48,7 +48,7 @@ Public Class Form1
         Dim larghinstanza As Integer
         Dim larghstanza As Integer
         Dim nx1 As Integer, ny1 As Integer
-        Dim contai As Integer, contak As Integer
+        Dim contai As Integer = 5, contak As Integer
 
         If lun >= 22 Then
 
@@ -65,6 +65,8 @@ Public Class Form1
             For i = 0 To nc
 
                 'ad ogni ciclo cambio colore, colore degli schemi muta potenzialmente - lo setta in modo random
+                lineBrush.Dispose()
+                myPen.Dispose()
                 lineBrush = New SolidBrush(Color.FromArgb(Int(155 * Rnd() + 100), Int(60 * Rnd()), Int(60 * Rnd())))
                 myPen = New Pen(lineBrush, Int(4 * Rnd() + 1))
 
@@ -85,7 +87,7 @@ Public Class Form1
 
                         'quanto piegamento dovrebbe fare??
                         If npuntipiegati >= 5 Then
-                            ' Below 5, contai keeps the value from the previous row.
+                            ' Below 5, contai keeps the value from the previous row, or 5 before the first.
                             contai = npuntipiegati
                         End If
                         larghinstanza = Int(totlarg / contai)

@@ -59,6 +59,16 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub DayWhoseFirstVertexFallsNearMidPageStillDraws()
+        ' With this seed the first stroke of day 26 skips every row above row 280.
+        Rnd(-766)
+        form.Button1.Text = "26"
+        form.Button1.PerformClick()
+        Assert.Equal("27", form.Button1.Text)
+        Assert.True(HasStrokes())
+    End Sub
+
+    <Fact>
     Public Sub DayBefore22HasNoStrokes()
         form.Button1.Text = "21"
         form.Button1.PerformClick()
