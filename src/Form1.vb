@@ -43,12 +43,11 @@ Public Class Form1
         myGraphics.DrawString(Button1.Text, myfont, fontBrush, 30, 30)
 
         Dim nc As Integer
-        Dim incrementoverticale As Integer
         Dim npuntipiegati As Integer
         Dim larghinstanza As Integer
         Dim larghstanza As Integer
-        Dim nx1 As Integer, ny1 As Integer
-        Dim contai As Integer = 5, contak As Integer
+        Dim nx1 As Integer
+        Dim contai As Integer = 5
 
         If lun >= 22 Then
 
@@ -121,10 +120,6 @@ Public Class Form1
 
         ' This must come before Print, because PrintPage draws PictureBox1.Image.
         PictureBox1.Image = myBMP
-
-        Dim tempo As String
-        Dim cartoncino As String
-        tempo = "C:\Users\computer\Documents\myPic.bmp"
 
         PD.Print()
 
