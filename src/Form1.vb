@@ -78,7 +78,7 @@ Public Class Form1
                     ' About half the rows add a vertex.
                     If Rnd() * 6 > 3 Then
 
-                        npuntipiegati = Int(party - t) 'differenza
+                        npuntipiegati = party - t 'differenza
                         npuntipiegati = Math.Abs(npuntipiegati)  'valore assoluto
                         ' Rows near mid-page give a small count. With party 421 and nc 8, row 20
                         ' gives Int(401/8)+1 = 51.
