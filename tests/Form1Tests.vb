@@ -13,9 +13,6 @@ Public Class Form1Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         form.Timer1.Enabled = False
         form.Dispose()
-        ' Finalize the form's Graphics now; Mono crashes the test host finalizing it at shutdown.
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
     End Sub
 
     Private Function PageCount() As Integer
